@@ -17,7 +17,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.MainForm
+            Me.MainForm = Global.BABELGUI.MainForm
         End Sub
     End Class
 End Namespace

@@ -35,6 +35,21 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub ScriptHowToColoursKeywordsAndStringsByTheVBPropertiesDefinition()
+        Dim keyword, text As Drawing.Color
+        OpenFromMenu(Of howtoFRM)(Function(main) main.ScriptHowToToolStripMenuItem,
+                                  Sub(howto)
+                                      Dim editor = howto.TextEditorControl1
+                                      editor.Select(editor.Text.IndexOf("Dim once"), 3)
+                                      keyword = editor.SelectionColor
+                                      editor.Select(editor.Text.IndexOf("""Two clicks!"""), 13)
+                                      text = editor.SelectionColor
+                                  End Sub)
+        Assert.Equal(Drawing.Color.Blue.ToArgb(), keyword.ToArgb())
+        Assert.Equal(Drawing.Color.Maroon.ToArgb(), text.ToArgb())
+    End Sub
+
+    <Fact>
     Public Sub ButtonsSwapTheTwoExamples()
         Dim second As String = Nothing, first As String = Nothing
         OpenFromMenu(Of howtoFRM)(Function(main) main.ScriptHowToToolStripMenuItem,

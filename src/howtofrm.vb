@@ -64,13 +64,13 @@ Public Class howtoFRM
     End Sub
 
     ''' <summary>
-    ''' Replaces the editor text with a second example whose time limit comes from getValue(1) and
-    ''' whose press type comes from getValue(2).
+    ''' Copies to the clipboard a second example whose time limit comes from getValue(1) and whose
+    ''' press type comes from getValue(2).
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' The numbers 3, 5 and 2 map to the press checks named in the inline comments of the
         ' script.
-        TextEditorControl1.Text = "Dim t1 As Integer = System.Environment.TickCount()" & _
+        Clipboard.SetText("Dim t1 As Integer = System.Environment.TickCount()" & _
                                    vbNewLine & vbNewLine & _
                                    "While (System.Environment.TickCount() - t1) < getValue(1)" & vbNewLine & vbNewLine & _
                                    " Dim t_result as Integer = getValue(2)" & vbNewLine & vbNewLine & _
@@ -86,7 +86,7 @@ Public Class howtoFRM
                                    "  setValue(3, 2)" & vbNewLine & vbNewLine & _
                                    " Exit While" & vbNewLine & vbNewLine & _
                                    " End Select" & vbNewLine & vbNewLine & _
-                                   "End While "
+                                   "End While ")
         TextEditorControl1.Refresh()
     End Sub
 

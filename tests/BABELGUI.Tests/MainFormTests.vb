@@ -50,17 +50,17 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub ButtonsSwapTheTwoExamples()
-        Dim second As String = Nothing, first As String = Nothing
+    Public Sub CopyToClipboardCopiesTheSecondExampleAndLeavesTheEditorAsItIs()
+        Dim copied As String = Nothing, shown As String = Nothing
         OpenFromMenu(Of howtoFRM)(Function(main) main.ScriptHowToToolStripMenuItem,
                                   Sub(howto)
+                                      Clipboard.SetText("before")
                                       howto.Button2.PerformClick()
-                                      second = howto.TextEditorControl1.Text
-                                      howto.Button1.PerformClick()
-                                      first = howto.TextEditorControl1.Text
+                                      copied = Clipboard.GetText()
+                                      shown = howto.TextEditorControl1.Text
                                   End Sub)
-        Assert.StartsWith("Dim t1 As Integer", second)
-        Assert.StartsWith("This is an example", first)
+        Assert.StartsWith("Dim t1 As Integer", copied)
+        Assert.StartsWith("This is an example", shown)
     End Sub
 
     <Fact>

@@ -87,7 +87,6 @@ Public Class howtoFRM
                                    " Exit While" & vbNewLine & vbNewLine & _
                                    " End Select" & vbNewLine & vbNewLine & _
                                    "End While ")
-        TextEditorControl1.Refresh()
     End Sub
 
 End Class
